@@ -30,7 +30,8 @@ mono stubs/TranslatorService/bin/Debug/net48/TranslatorService.exe & pids+=($!)
 for _ in $(seq 100); do (exec 3<>/dev/tcp/127.0.0.1/8733) 2>/dev/null && break; sleep 0.2; done
 
 if [ "${1:-}" = test ]; then
-  mono ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe tests/bin/Debug/net48/goTranslateIt.Tests.dll
+  packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
+  mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/Debug/net48/goTranslateIt.Tests.dll
 else
   mono 001_goTranslateIt/src/bin/Debug/net48/goTranslateIt.exe
 fi
