@@ -24,6 +24,11 @@ Public Class SpeakTests
             Threading.Thread.Sleep(200)
         End While
         Assert.True(New FileInfo(Played).Length > 1000)
+
+        ' Options open again, showing the folder.
+        goTranslateIt.My.Forms.configuration.Show()
+        Assert.Empty(Messages(Sub() main.btnSpeak.PerformClick()))
+        Assert.True(File.Exists(Path.Combine(speechFolder, "speech.wav")))
     End Sub
 
     <Fact>

@@ -28,5 +28,10 @@ Public Class TranslateTests
         main.btnTranslate.PerformClick()
         Assert.Equal("good night", main.rtbFrom.Text)
         Assert.Equal("bon nuit", main.rtbResult.Text)
+
+        ' Text that only mentions the phrase is not a document and is translated as it stands.
+        main.rtbFrom.Text = "the xml version is good"
+        Assert.Empty(Messages(Sub() main.btnTranslate.PerformClick()))
+        Assert.Equal("le xml version est bon", main.rtbResult.Text)
     End Sub
 End Class

@@ -162,7 +162,7 @@ Public Class goti
     End Sub
 
     Private Sub btnSpeak_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSpeak.Click
-        If rtbFrom.Text.Trim.Length = 0 Then
+        If rtbResult.Text.Trim.Length = 0 Then
             MessageBox.Show("Text field is empty!", "Nothing to Translate", _
                             MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             rtbFrom.Focus()
@@ -179,7 +179,7 @@ Public Class goti
     ''' to the default False, which the caller reports as unsupported.
     ''' </summary>
     Public Function checkSpeechLanguages() As Boolean
-        If configuration.speechPathBox.Text = "" Then
+        If configuration.speechPathBox.Text = "" OrElse configuration.speechPathBox.Text = My.Settings.speechPath Then
             Dim speechLanguages() As String = BingTranslation.BingClient.GetLanguagesForSpeak("YOUR_BING_APP_ID")
             For Each langspeech In speechLanguages
                 ' This is a substring match, so a target code passes if it contains any speech
@@ -220,16 +220,19 @@ Public Class goti
                             MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         Else
             ' Source text containing "xml version" is treated as an XML document. Only its
-            ' InnerText is sent for translation, and it replaces the markup in rtbFrom. Malformed
-            ' XML throws from Load before translation starts.
+            ' InnerText is sent for translation, and it replaces the markup in rtbFrom. Text that
+            ' does not load as XML is translated as it stands.
             If rtbFrom.Text.Contains("xml version") Then
                 Dim fromTextXML As String = rtbFrom.Text
                 Dim xmlDoc As New XmlDocument()
                 ' With no resolver, loading does not fetch external DTDs or entities named in the
                 ' pasted document.
                 xmlDoc.XmlResolver = Nothing
-                xmlDoc.Load(New StringReader(fromTextXML))
-                rtbFrom.Text = xmlDoc.InnerText
+                Try
+                    xmlDoc.Load(New StringReader(fromTextXML))
+                    rtbFrom.Text = xmlDoc.InnerText
+                Catch ex As XmlException
+                End Try
             End If
 
             Cursor.Current = Cursors.WaitCursor
