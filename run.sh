@@ -33,5 +33,5 @@ if [ "${1:-}" = test ]; then
   packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //')
   mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/Debug/net48/goTranslateIt.Tests.dll
 else
-  mono 001_goTranslateIt/src/bin/Debug/net48/goTranslateIt.exe
+  mono goTranslateIt/bin/Debug/net48/goTranslateIt.exe
 fi

@@ -1,7 +1,7 @@
-' Stand-in for the translation SOAP service (not the real service): it hosts part 002's
-' LanguageService contract on this machine. Its languages and a small word list come from
-' words.txt; Translate replaces word by word and keeps unknown words; Speak writes a wav with
-' espeak-ng and answers its file:// address.
+' Stand-in for the translation SOAP service (not the real service): it hosts the
+' LanguageService contract of goTranslateItBingTranslator on this machine. Its languages and a
+' small word list come from words.txt; Translate replaces word by word and keeps unknown words;
+' Speak writes a wav with espeak-ng and answers its file:// address.
 Imports System.IO
 Imports System.ServiceModel
 Imports System.Text.RegularExpressions
