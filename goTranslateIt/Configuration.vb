@@ -1,6 +1,6 @@
 Public Class configuration
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
 
         My.Settings.TransparencyPercent = NumericTransparency.Value
 
@@ -32,7 +32,7 @@ Public Class configuration
 
     End Sub
 
-    Private Sub NumericUpDown1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericTransparency.ValueChanged
+    Private Sub NumericTransparency_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NumericTransparency.ValueChanged
         ' Maximum is 99, so opacity never drops below 0.01; 30 gives 0.70.
         goti.Opacity = 1 - (NumericTransparency.Value / 100)
     End Sub

@@ -40,7 +40,7 @@ Partial Class goti
         Me.InsertSymbolToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.AppToolstrip = New System.Windows.Forms.ToolStrip
         Me.LoadFile = New System.Windows.Forms.ToolStripButton
-        Me.ToolStripButton1 = New System.Windows.Forms.ToolStripButton
+        Me.LoadMultipleFiles = New System.Windows.Forms.ToolStripButton
         Me.SaveFile = New System.Windows.Forms.ToolStripButton
         Me.Options = New System.Windows.Forms.ToolStripButton
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator
@@ -165,7 +165,7 @@ Partial Class goti
         '
         Me.AppToolstrip.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.AppToolstrip.ImageScalingSize = New System.Drawing.Size(32, 32)
-        Me.AppToolstrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LoadFile, Me.ToolStripButton1, Me.SaveFile, Me.Options, Me.ToolStripSeparator1, Me.AboutApp, Me.ExitApp})
+        Me.AppToolstrip.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.LoadFile, Me.LoadMultipleFiles, Me.SaveFile, Me.Options, Me.ToolStripSeparator1, Me.AboutApp, Me.ExitApp})
         Me.AppToolstrip.Location = New System.Drawing.Point(0, 0)
         Me.AppToolstrip.Name = "AppToolstrip"
         Me.AppToolstrip.Size = New System.Drawing.Size(467, 39)
@@ -180,14 +180,14 @@ Partial Class goti
         Me.LoadFile.Size = New System.Drawing.Size(69, 36)
         Me.LoadFile.Text = "Load"
         '
-        'ToolStripButton1
+        'LoadMultipleFiles
         '
-        Me.ToolStripButton1.Image = CType(resources.GetObject("ToolStripButton1.Image"), System.Drawing.Image)
-        Me.ToolStripButton1.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton1.Name = "ToolStripButton1"
-        Me.ToolStripButton1.Size = New System.Drawing.Size(87, 36)
-        Me.ToolStripButton1.Text = "Multiple"
-        Me.ToolStripButton1.ToolTipText = "Load multiple files"
+        Me.LoadMultipleFiles.Image = CType(resources.GetObject("LoadMultipleFiles.Image"), System.Drawing.Image)
+        Me.LoadMultipleFiles.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.LoadMultipleFiles.Name = "LoadMultipleFiles"
+        Me.LoadMultipleFiles.Size = New System.Drawing.Size(87, 36)
+        Me.LoadMultipleFiles.Text = "Multiple"
+        Me.LoadMultipleFiles.ToolTipText = "Load multiple files"
         '
         'SaveFile
         '
@@ -295,5 +295,5 @@ Partial Class goti
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents InsertSymbolToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents LoadMultipleFiles As System.Windows.Forms.ToolStripButton
 End Class

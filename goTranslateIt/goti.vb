@@ -51,7 +51,7 @@ Public Class goti
 
     End Sub
 
-    Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
+    Private Sub LoadMultipleFiles_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoadMultipleFiles.Click
         multiple.Show()
     End Sub
 
@@ -68,10 +68,10 @@ Public Class goti
     End Sub
 
     Private Sub SaveFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveFile.Click
-        SaveResulttxt()
+        SaveResultToFile()
     End Sub
 
-    Public Sub SaveResulttxt()
+    Public Sub SaveResultToFile()
         Dim SaveFileDialog As New SaveFileDialog()
 
         SaveFileDialog.Filter = "txt files (*.txt)|*.txt|rtf files (*.rtf)|*.rtf"

@@ -12,7 +12,7 @@ Public Class ScreensTests
         Assert.Equal(0.7, main.Opacity, 2)
         options.cbLanguagePair.Checked = True
         main.LanguageTo.SelectedValue = "de"
-        options.Button1.PerformClick()
+        options.btnOK.PerformClick()
         Assert.True(options.IsDisposed)
         Assert.Equal(30, Settings.TransparencyPercent)
         Assert.True(Settings.SaveLanguage)
@@ -58,7 +58,7 @@ Public Class ScreensTests
         Dim second = Path.GetTempFileName() & ".txt"
         File.WriteAllText(first, "hello")
         File.WriteAllText(second, "good night")
-        main.ToolStripButton1.PerformClick()
+        main.LoadMultipleFiles.PerformClick()
         ChoosingFiles("""" & first & """ """ & second & """", Sub() goTranslateIt.My.Forms.multiple.btnChooseFiles.PerformClick())
         Assert.Equal("hello" & vbNewLine & "good night", main.rtbFrom.Text)
     End Sub

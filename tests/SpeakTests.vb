@@ -12,7 +12,7 @@ Public Class SpeakTests
         File.Delete(Played)
         goTranslateIt.My.Forms.configuration.Show()
         goTranslateIt.My.Forms.configuration.speechPathBox.Text = speechFolder
-        goTranslateIt.My.Forms.configuration.Button1.PerformClick()
+        goTranslateIt.My.Forms.configuration.btnOK.PerformClick()
         main.rtbFrom.Text = "good evening"
         main.btnTranslate.PerformClick()
 
