@@ -15,11 +15,10 @@ Module BingTranslation
 
     Public Sub BingTranslate()
         Try
-            Dim result As String = BingClient.Translate("YOUR_BING_APP_ID", goti.rtbFrom.Text, _
-                                                        CStr(goti.LanguageFrom.SelectedValue), _
-                                                        CStr(goti.LanguageTo.SelectedValue), _
-                                                        "text/plain", "general")
-            goti.rtbResult.Text = result
+            goti.rtbResult.Text = BingClient.Translate("YOUR_BING_APP_ID", goti.rtbFrom.Text, _
+                                                       CStr(goti.LanguageFrom.SelectedValue), _
+                                                       CStr(goti.LanguageTo.SelectedValue), _
+                                                       "text/plain", "general")
 
         Catch ex As Exception
             ' Any failure is logged and reported here instead of propagating, so the result box

@@ -8,9 +8,7 @@ Public Class configuration
             My.Settings.SaveLanguage = True
             ' The pair is read before the combos are reset below; reading it after the reset would
             ' always save the defaults.
-            Dim langFrom As String = goti.LanguageFrom.Text
-            Dim langTo As String = goti.LanguageTo.Text
-            My.Settings.Languages = langFrom & "&" & langTo
+            My.Settings.Languages = goti.LanguageFrom.Text & "&" & goti.LanguageTo.Text
         Else
             My.Settings.SaveLanguage = False
             My.Settings.Languages = ""

@@ -13,11 +13,10 @@ Module GoogleTranslation
         Try
             Dim client As New TranslateClient("")
 
-            Dim result As String = client.Translate(goti.rtbFrom.Text, _
-                                                    CStr(goti.LanguageFrom.SelectedValue), _
-                                                    CStr(goti.LanguageTo.SelectedValue), _
-                                                         CStr(TranslateFormat.Text))
-            goti.rtbResult.Text = result
+            goti.rtbResult.Text = client.Translate(goti.rtbFrom.Text, _
+                                                   CStr(goti.LanguageFrom.SelectedValue), _
+                                                   CStr(goti.LanguageTo.SelectedValue), _
+                                                   CStr(TranslateFormat.Text))
 
         Catch ex As Exception
             ' Any failure is logged and reported here instead of propagating, so the result box

@@ -4,9 +4,7 @@ Imports System.Xml
 Public Class goti
 
     Private Sub PasteFromClipboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PasteFromClipboard.Click
-        Dim TextFromClipboard As String = My.Computer.Clipboard.GetText
-
-        rtbFrom.Text = TextFromClipboard
+        rtbFrom.Text = My.Computer.Clipboard.GetText
     End Sub
 
     Private Sub CopyToClipboard_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopyToClipboard.Click
@@ -90,16 +88,9 @@ Public Class goti
         ' The language pair is written only when SaveLanguage is on, and the settings are saved
         ' immediately.
         If My.Settings.SaveLanguage Then
-            Dim languagespath As String
-
-            Dim languageFromText As String = LanguageFrom.Text
-            Dim languageToText As String = LanguageTo.Text
-
             ' Stored as the two display names joined by "&", e.g. "English&French". goti_Load
             ' splits on "&", so the names must not contain it.
-            languagespath = languageFromText & "&" & languageToText
-
-            My.Settings.Languages = languagespath
+            My.Settings.Languages = LanguageFrom.Text & "&" & LanguageTo.Text
             My.Settings.Save()
 
         End If
@@ -223,13 +214,12 @@ Public Class goti
             ' InnerText is sent for translation, and it replaces the markup in rtbFrom. Text that
             ' does not load as XML is translated as it stands.
             If rtbFrom.Text.Contains("xml version") Then
-                Dim fromTextXML As String = rtbFrom.Text
                 Dim xmlDoc As New XmlDocument()
                 ' With no resolver, loading does not fetch external DTDs or entities named in the
                 ' pasted document.
                 xmlDoc.XmlResolver = Nothing
                 Try
-                    xmlDoc.Load(New StringReader(fromTextXML))
+                    xmlDoc.Load(New StringReader(rtbFrom.Text))
                     rtbFrom.Text = xmlDoc.InnerText
                 Catch ex As XmlException
                 End Try
