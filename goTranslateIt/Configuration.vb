@@ -57,7 +57,7 @@ Public Class configuration
 
     End Sub
 
-    Private Sub speechPath_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles speechPathBox.TextChanged
+    Private Sub speechPathBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles speechPathBox.TextChanged
         ' The setting follows every edit, so a Browse or Clear takes effect without OK.
         My.Settings.speechPath = speechPathBox.Text
     End Sub

@@ -33,7 +33,7 @@ Partial Class goti
         Me.LanguageTo = New System.Windows.Forms.ComboBox
         Me.btnSwapLanguages = New System.Windows.Forms.Button
         Me.rtbFrom = New System.Windows.Forms.RichTextBox
-        Me.SourceTextContent = New System.Windows.Forms.ContextMenuStrip(Me.components)
+        Me.SourceTextContext = New System.Windows.Forms.ContextMenuStrip(Me.components)
         Me.UndoChanges = New System.Windows.Forms.ToolStripMenuItem
         Me.RedoChanges = New System.Windows.Forms.ToolStripMenuItem
         Me.PasteFromClipboard = New System.Windows.Forms.ToolStripMenuItem
@@ -49,7 +49,7 @@ Partial Class goti
         Me.Label1 = New System.Windows.Forms.Label
         Me.Label2 = New System.Windows.Forms.Label
         Me.ResultContext.SuspendLayout()
-        Me.SourceTextContent.SuspendLayout()
+        Me.SourceTextContext.SuspendLayout()
         Me.AppToolstrip.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -123,7 +123,7 @@ Partial Class goti
         '
         'rtbFrom
         '
-        Me.rtbFrom.ContextMenuStrip = Me.SourceTextContent
+        Me.rtbFrom.ContextMenuStrip = Me.SourceTextContext
         Me.rtbFrom.Location = New System.Drawing.Point(12, 72)
         Me.rtbFrom.MaxLength = 5000
         Me.rtbFrom.Name = "rtbFrom"
@@ -131,11 +131,11 @@ Partial Class goti
         Me.rtbFrom.TabIndex = 1
         Me.rtbFrom.Text = ""
         '
-        'SourceTextContent
+        'SourceTextContext
         '
-        Me.SourceTextContent.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UndoChanges, Me.RedoChanges, Me.PasteFromClipboard, Me.InsertSymbolToolStripMenuItem})
-        Me.SourceTextContent.Name = "ContextMenuStrip1"
-        Me.SourceTextContent.Size = New System.Drawing.Size(146, 92)
+        Me.SourceTextContext.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.UndoChanges, Me.RedoChanges, Me.PasteFromClipboard, Me.InsertSymbolToolStripMenuItem})
+        Me.SourceTextContext.Name = "ContextMenuStrip1"
+        Me.SourceTextContext.Size = New System.Drawing.Size(146, 92)
         '
         'UndoChanges
         '
@@ -265,7 +265,7 @@ Partial Class goti
         Me.Name = "goti"
         Me.Text = "goTranslateIt 3.5"
         Me.ResultContext.ResumeLayout(False)
-        Me.SourceTextContent.ResumeLayout(False)
+        Me.SourceTextContext.ResumeLayout(False)
         Me.AppToolstrip.ResumeLayout(False)
         Me.AppToolstrip.PerformLayout()
         Me.ResumeLayout(False)
@@ -279,7 +279,7 @@ Partial Class goti
     Friend WithEvents LanguageTo As System.Windows.Forms.ComboBox
     Friend WithEvents btnSwapLanguages As System.Windows.Forms.Button
     Friend WithEvents rtbFrom As System.Windows.Forms.RichTextBox
-    Friend WithEvents SourceTextContent As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents SourceTextContext As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents UndoChanges As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RedoChanges As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents PasteFromClipboard As System.Windows.Forms.ToolStripMenuItem
